@@ -1,0 +1,359 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Spiraz
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.CyclesBox = New System.Windows.Forms.TextBox()
+        Me.infoLabel = New System.Windows.Forms.Label()
+        Me.LoopsBox = New System.Windows.Forms.TextBox()
+        Me.RadiusBox = New System.Windows.Forms.TextBox()
+        Me.SmoothnessBox = New System.Windows.Forms.TextBox()
+        Me.HoleBox = New System.Windows.Forms.TextBox()
+        Me.ToDo = New System.Windows.Forms.TextBox()
+        Me.PickedList = New System.Windows.Forms.TextBox()
+        Me.StartBox = New System.Windows.Forms.TextBox()
+        Me.StopBox = New System.Windows.Forms.CheckBox()
+        Me.ClearCheckBox = New System.Windows.Forms.CheckBox()
+        Me.PenButton = New System.Windows.Forms.CheckBox()
+        Me.OneColourButton = New System.Windows.Forms.CheckBox()
+        Me.RainbowButton = New System.Windows.Forms.CheckBox()
+        Me.BlackButton = New System.Windows.Forms.CheckBox()
+        Me.PickedButton = New System.Windows.Forms.CheckBox()
+        Me.LeftButton = New System.Windows.Forms.RadioButton()
+        Me.MiddleButton = New System.Windows.Forms.RadioButton()
+        Me.RightButton = New System.Windows.Forms.RadioButton()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.PickedVals = New System.Windows.Forms.TextBox()
+        Me.SystemButton = New System.Windows.Forms.RadioButton()
+        Me.PickColours = New System.Windows.Forms.CheckBox()
+        Me.DemoButton = New System.Windows.Forms.Button()
+        Me.Epitrochoid = New System.Windows.Forms.CheckBox()
+        Me.Hypotrochoid = New System.Windows.Forms.CheckBox()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Location = New System.Drawing.Point(12, 57)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(1263, 792)
+        Me.PictureBox1.TabIndex = 0
+        Me.PictureBox1.TabStop = False
+        '
+        'CyclesBox
+        '
+        Me.CyclesBox.Location = New System.Drawing.Point(12, 8)
+        Me.CyclesBox.Name = "CyclesBox"
+        Me.CyclesBox.Size = New System.Drawing.Size(16, 20)
+        Me.CyclesBox.TabIndex = 1
+        '
+        'infoLabel
+        '
+        Me.infoLabel.AutoSize = True
+        Me.infoLabel.Location = New System.Drawing.Point(652, 16)
+        Me.infoLabel.Name = "infoLabel"
+        Me.infoLabel.Size = New System.Drawing.Size(24, 13)
+        Me.infoLabel.TabIndex = 2
+        Me.infoLabel.Text = "info"
+        '
+        'LoopsBox
+        '
+        Me.LoopsBox.Location = New System.Drawing.Point(45, 8)
+        Me.LoopsBox.Name = "LoopsBox"
+        Me.LoopsBox.Size = New System.Drawing.Size(34, 20)
+        Me.LoopsBox.TabIndex = 3
+        '
+        'RadiusBox
+        '
+        Me.RadiusBox.Location = New System.Drawing.Point(85, 8)
+        Me.RadiusBox.Name = "RadiusBox"
+        Me.RadiusBox.Size = New System.Drawing.Size(31, 20)
+        Me.RadiusBox.TabIndex = 4
+        '
+        'SmoothnessBox
+        '
+        Me.SmoothnessBox.Location = New System.Drawing.Point(122, 8)
+        Me.SmoothnessBox.Name = "SmoothnessBox"
+        Me.SmoothnessBox.Size = New System.Drawing.Size(23, 20)
+        Me.SmoothnessBox.TabIndex = 5
+        '
+        'HoleBox
+        '
+        Me.HoleBox.Location = New System.Drawing.Point(181, 8)
+        Me.HoleBox.Name = "HoleBox"
+        Me.HoleBox.Size = New System.Drawing.Size(20, 20)
+        Me.HoleBox.TabIndex = 6
+        '
+        'ToDo
+        '
+        Me.ToDo.Location = New System.Drawing.Point(151, 8)
+        Me.ToDo.Name = "ToDo"
+        Me.ToDo.Size = New System.Drawing.Size(24, 20)
+        Me.ToDo.TabIndex = 7
+        '
+        'PickedList
+        '
+        Me.PickedList.Location = New System.Drawing.Point(162, 34)
+        Me.PickedList.Name = "PickedList"
+        Me.PickedList.Size = New System.Drawing.Size(100, 20)
+        Me.PickedList.TabIndex = 8
+        '
+        'StartBox
+        '
+        Me.StartBox.Location = New System.Drawing.Point(207, 9)
+        Me.StartBox.Name = "StartBox"
+        Me.StartBox.Size = New System.Drawing.Size(32, 20)
+        Me.StartBox.TabIndex = 9
+        '
+        'StopBox
+        '
+        Me.StopBox.AutoSize = True
+        Me.StopBox.Location = New System.Drawing.Point(499, 11)
+        Me.StopBox.Name = "StopBox"
+        Me.StopBox.Size = New System.Drawing.Size(48, 17)
+        Me.StopBox.TabIndex = 10
+        Me.StopBox.Text = "Stop"
+        Me.StopBox.UseVisualStyleBackColor = True
+        '
+        'ClearCheckBox
+        '
+        Me.ClearCheckBox.AutoSize = True
+        Me.ClearCheckBox.Location = New System.Drawing.Point(499, 34)
+        Me.ClearCheckBox.Name = "ClearCheckBox"
+        Me.ClearCheckBox.Size = New System.Drawing.Size(49, 17)
+        Me.ClearCheckBox.TabIndex = 11
+        Me.ClearCheckBox.Text = "clear"
+        Me.ClearCheckBox.UseVisualStyleBackColor = True
+        '
+        'PenButton
+        '
+        Me.PenButton.AutoSize = True
+        Me.PenButton.Location = New System.Drawing.Point(553, 11)
+        Me.PenButton.Name = "PenButton"
+        Me.PenButton.Size = New System.Drawing.Size(15, 14)
+        Me.PenButton.TabIndex = 12
+        Me.PenButton.UseVisualStyleBackColor = True
+        '
+        'OneColourButton
+        '
+        Me.OneColourButton.AutoSize = True
+        Me.OneColourButton.Location = New System.Drawing.Point(567, 34)
+        Me.OneColourButton.Name = "OneColourButton"
+        Me.OneColourButton.Size = New System.Drawing.Size(15, 14)
+        Me.OneColourButton.TabIndex = 13
+        Me.OneColourButton.UseVisualStyleBackColor = True
+        '
+        'RainbowButton
+        '
+        Me.RainbowButton.AutoSize = True
+        Me.RainbowButton.Location = New System.Drawing.Point(575, 11)
+        Me.RainbowButton.Name = "RainbowButton"
+        Me.RainbowButton.Size = New System.Drawing.Size(15, 14)
+        Me.RainbowButton.TabIndex = 14
+        Me.RainbowButton.UseVisualStyleBackColor = True
+        '
+        'BlackButton
+        '
+        Me.BlackButton.AutoSize = True
+        Me.BlackButton.Location = New System.Drawing.Point(589, 30)
+        Me.BlackButton.Name = "BlackButton"
+        Me.BlackButton.Size = New System.Drawing.Size(15, 14)
+        Me.BlackButton.TabIndex = 15
+        Me.BlackButton.UseVisualStyleBackColor = True
+        '
+        'PickedButton
+        '
+        Me.PickedButton.AutoSize = True
+        Me.PickedButton.Location = New System.Drawing.Point(607, 8)
+        Me.PickedButton.Name = "PickedButton"
+        Me.PickedButton.Size = New System.Drawing.Size(15, 14)
+        Me.PickedButton.TabIndex = 16
+        Me.PickedButton.UseVisualStyleBackColor = True
+        '
+        'LeftButton
+        '
+        Me.LeftButton.AutoSize = True
+        Me.LeftButton.Location = New System.Drawing.Point(268, 3)
+        Me.LeftButton.Name = "LeftButton"
+        Me.LeftButton.Size = New System.Drawing.Size(43, 17)
+        Me.LeftButton.TabIndex = 19
+        Me.LeftButton.TabStop = True
+        Me.LeftButton.Text = "Left"
+        Me.LeftButton.UseVisualStyleBackColor = True
+        '
+        'MiddleButton
+        '
+        Me.MiddleButton.AutoSize = True
+        Me.MiddleButton.Location = New System.Drawing.Point(268, 16)
+        Me.MiddleButton.Name = "MiddleButton"
+        Me.MiddleButton.Size = New System.Drawing.Size(56, 17)
+        Me.MiddleButton.TabIndex = 20
+        Me.MiddleButton.TabStop = True
+        Me.MiddleButton.Text = "Middle"
+        Me.MiddleButton.UseVisualStyleBackColor = True
+        '
+        'RightButton
+        '
+        Me.RightButton.AutoSize = True
+        Me.RightButton.Location = New System.Drawing.Point(268, 30)
+        Me.RightButton.Name = "RightButton"
+        Me.RightButton.Size = New System.Drawing.Size(50, 17)
+        Me.RightButton.TabIndex = 21
+        Me.RightButton.TabStop = True
+        Me.RightButton.Text = "Right"
+        Me.RightButton.UseVisualStyleBackColor = True
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Location = New System.Drawing.Point(331, 4)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(14, 13)
+        Me.RadioButton1.TabIndex = 22
+        Me.RadioButton1.TabStop = True
+        Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'PickedVals
+        '
+        Me.PickedVals.Location = New System.Drawing.Point(12, 34)
+        Me.PickedVals.Name = "PickedVals"
+        Me.PickedVals.Size = New System.Drawing.Size(100, 20)
+        Me.PickedVals.TabIndex = 23
+        '
+        'SystemButton
+        '
+        Me.SystemButton.AutoSize = True
+        Me.SystemButton.Location = New System.Drawing.Point(331, 37)
+        Me.SystemButton.Name = "SystemButton"
+        Me.SystemButton.Size = New System.Drawing.Size(14, 13)
+        Me.SystemButton.TabIndex = 24
+        Me.SystemButton.TabStop = True
+        Me.SystemButton.UseVisualStyleBackColor = True
+        '
+        'PickColours
+        '
+        Me.PickColours.AutoSize = True
+        Me.PickColours.Location = New System.Drawing.Point(378, 49)
+        Me.PickColours.Name = "PickColours"
+        Me.PickColours.Size = New System.Drawing.Size(81, 17)
+        Me.PickColours.TabIndex = 25
+        Me.PickColours.Text = "CheckBox1"
+        Me.PickColours.UseVisualStyleBackColor = True
+        '
+        'DemoButton
+        '
+        Me.DemoButton.Location = New System.Drawing.Point(638, 24)
+        Me.DemoButton.Name = "DemoButton"
+        Me.DemoButton.Size = New System.Drawing.Size(75, 23)
+        Me.DemoButton.TabIndex = 26
+        Me.DemoButton.Text = "Demo!"
+        Me.DemoButton.UseVisualStyleBackColor = True
+        '
+        'Epitrochoid
+        '
+        Me.Epitrochoid.AutoSize = True
+        Me.Epitrochoid.Location = New System.Drawing.Point(380, 26)
+        Me.Epitrochoid.Name = "Epitrochoid"
+        Me.Epitrochoid.Size = New System.Drawing.Size(79, 17)
+        Me.Epitrochoid.TabIndex = 18
+        Me.Epitrochoid.Text = "Epitrochoid"
+        Me.Epitrochoid.UseVisualStyleBackColor = True
+        '
+        'Hypotrochoid
+        '
+        Me.Hypotrochoid.AutoSize = True
+        Me.Hypotrochoid.Location = New System.Drawing.Point(380, 4)
+        Me.Hypotrochoid.Name = "Hypotrochoid"
+        Me.Hypotrochoid.Size = New System.Drawing.Size(89, 17)
+        Me.Hypotrochoid.TabIndex = 17
+        Me.Hypotrochoid.Text = "Hypotrochoid"
+        Me.Hypotrochoid.UseVisualStyleBackColor = True
+        '
+        'Spiraz
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(712, 516)
+        Me.Controls.Add(Me.DemoButton)
+        Me.Controls.Add(Me.PickColours)
+        Me.Controls.Add(Me.SystemButton)
+        Me.Controls.Add(Me.PickedVals)
+        Me.Controls.Add(Me.RadioButton1)
+        Me.Controls.Add(Me.RightButton)
+        Me.Controls.Add(Me.MiddleButton)
+        Me.Controls.Add(Me.LeftButton)
+        Me.Controls.Add(Me.Epitrochoid)
+        Me.Controls.Add(Me.Hypotrochoid)
+        Me.Controls.Add(Me.PickedButton)
+        Me.Controls.Add(Me.BlackButton)
+        Me.Controls.Add(Me.RainbowButton)
+        Me.Controls.Add(Me.OneColourButton)
+        Me.Controls.Add(Me.PenButton)
+        Me.Controls.Add(Me.ClearCheckBox)
+        Me.Controls.Add(Me.StopBox)
+        Me.Controls.Add(Me.StartBox)
+        Me.Controls.Add(Me.PickedList)
+        Me.Controls.Add(Me.ToDo)
+        Me.Controls.Add(Me.HoleBox)
+        Me.Controls.Add(Me.SmoothnessBox)
+        Me.Controls.Add(Me.RadiusBox)
+        Me.Controls.Add(Me.LoopsBox)
+        Me.Controls.Add(Me.infoLabel)
+        Me.Controls.Add(Me.CyclesBox)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Name = "Spiraz"
+        Me.Text = "Form1"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents CyclesBox As System.Windows.Forms.TextBox
+    Friend WithEvents infoLabel As System.Windows.Forms.Label
+    Friend WithEvents LoopsBox As System.Windows.Forms.TextBox
+    Friend WithEvents RadiusBox As System.Windows.Forms.TextBox
+    Friend WithEvents SmoothnessBox As System.Windows.Forms.TextBox
+    Friend WithEvents HoleBox As System.Windows.Forms.TextBox
+    Friend WithEvents ToDo As System.Windows.Forms.TextBox
+    Friend WithEvents PickedList As System.Windows.Forms.TextBox
+    Friend WithEvents StartBox As System.Windows.Forms.TextBox
+    Friend WithEvents StopBox As System.Windows.Forms.CheckBox
+    Friend WithEvents ClearCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents PenButton As System.Windows.Forms.CheckBox
+    Friend WithEvents OneColourButton As System.Windows.Forms.CheckBox
+    Friend WithEvents RainbowButton As System.Windows.Forms.CheckBox
+    Friend WithEvents BlackButton As System.Windows.Forms.CheckBox
+    Friend WithEvents PickedButton As System.Windows.Forms.CheckBox
+    Friend WithEvents LeftButton As System.Windows.Forms.RadioButton
+    Friend WithEvents MiddleButton As System.Windows.Forms.RadioButton
+    Friend WithEvents RightButton As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents PickedVals As System.Windows.Forms.TextBox
+    Friend WithEvents SystemButton As System.Windows.Forms.RadioButton
+    Friend WithEvents PickColours As System.Windows.Forms.CheckBox
+    Friend WithEvents DemoButton As System.Windows.Forms.Button
+    Friend WithEvents Epitrochoid As System.Windows.Forms.CheckBox
+    Friend WithEvents Hypotrochoid As System.Windows.Forms.CheckBox
+
+End Class
