@@ -293,7 +293,7 @@ Partial Class Spiraz
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(712, 516)
+        Me.ClientSize = New System.Drawing.Size(1287, 861)
         Me.Controls.Add(Me.DemoButton)
         Me.Controls.Add(Me.PickColours)
         Me.Controls.Add(Me.SystemButton)
