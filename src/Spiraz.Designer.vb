@@ -49,12 +49,20 @@ Partial Class Spiraz
         Me.DemoButton = New System.Windows.Forms.Button()
         Me.Epitrochoid = New System.Windows.Forms.CheckBox()
         Me.Hypotrochoid = New System.Windows.Forms.CheckBox()
+        Me.DrawButton = New System.Windows.Forms.Button()
+        Me.CyclesLabel = New System.Windows.Forms.Label()
+        Me.LoopsLabel = New System.Windows.Forms.Label()
+        Me.RadiusLabel = New System.Windows.Forms.Label()
+        Me.SmoothnessLabel = New System.Windows.Forms.Label()
+        Me.DrawnLabel = New System.Windows.Forms.Label()
+        Me.HoleLabel = New System.Windows.Forms.Label()
+        Me.StartLabel = New System.Windows.Forms.Label()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(12, 57)
+        Me.PictureBox1.Location = New System.Drawing.Point(12, 72)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(1263, 792)
         Me.PictureBox1.TabIndex = 0
@@ -62,15 +70,15 @@ Partial Class Spiraz
         '
         'CyclesBox
         '
-        Me.CyclesBox.Location = New System.Drawing.Point(12, 8)
+        Me.CyclesBox.Location = New System.Drawing.Point(12, 20)
         Me.CyclesBox.Name = "CyclesBox"
-        Me.CyclesBox.Size = New System.Drawing.Size(16, 20)
+        Me.CyclesBox.Size = New System.Drawing.Size(40, 20)
         Me.CyclesBox.TabIndex = 1
         '
         'infoLabel
         '
         Me.infoLabel.AutoSize = True
-        Me.infoLabel.Location = New System.Drawing.Point(652, 16)
+        Me.infoLabel.Location = New System.Drawing.Point(760, 50)
         Me.infoLabel.Name = "infoLabel"
         Me.infoLabel.Size = New System.Drawing.Size(24, 13)
         Me.infoLabel.TabIndex = 2
@@ -78,57 +86,57 @@ Partial Class Spiraz
         '
         'LoopsBox
         '
-        Me.LoopsBox.Location = New System.Drawing.Point(45, 8)
+        Me.LoopsBox.Location = New System.Drawing.Point(56, 20)
         Me.LoopsBox.Name = "LoopsBox"
-        Me.LoopsBox.Size = New System.Drawing.Size(34, 20)
+        Me.LoopsBox.Size = New System.Drawing.Size(40, 20)
         Me.LoopsBox.TabIndex = 3
         '
         'RadiusBox
         '
-        Me.RadiusBox.Location = New System.Drawing.Point(85, 8)
+        Me.RadiusBox.Location = New System.Drawing.Point(100, 20)
         Me.RadiusBox.Name = "RadiusBox"
-        Me.RadiusBox.Size = New System.Drawing.Size(31, 20)
+        Me.RadiusBox.Size = New System.Drawing.Size(40, 20)
         Me.RadiusBox.TabIndex = 4
         '
         'SmoothnessBox
         '
-        Me.SmoothnessBox.Location = New System.Drawing.Point(122, 8)
+        Me.SmoothnessBox.Location = New System.Drawing.Point(144, 20)
         Me.SmoothnessBox.Name = "SmoothnessBox"
-        Me.SmoothnessBox.Size = New System.Drawing.Size(23, 20)
+        Me.SmoothnessBox.Size = New System.Drawing.Size(64, 20)
         Me.SmoothnessBox.TabIndex = 5
         '
         'HoleBox
         '
-        Me.HoleBox.Location = New System.Drawing.Point(181, 8)
+        Me.HoleBox.Location = New System.Drawing.Point(260, 20)
         Me.HoleBox.Name = "HoleBox"
-        Me.HoleBox.Size = New System.Drawing.Size(20, 20)
+        Me.HoleBox.Size = New System.Drawing.Size(40, 20)
         Me.HoleBox.TabIndex = 6
         '
         'ToDo
         '
-        Me.ToDo.Location = New System.Drawing.Point(151, 8)
+        Me.ToDo.Location = New System.Drawing.Point(212, 20)
         Me.ToDo.Name = "ToDo"
-        Me.ToDo.Size = New System.Drawing.Size(24, 20)
+        Me.ToDo.Size = New System.Drawing.Size(44, 20)
         Me.ToDo.TabIndex = 7
         '
         'PickedList
         '
-        Me.PickedList.Location = New System.Drawing.Point(162, 34)
+        Me.PickedList.Location = New System.Drawing.Point(525, 44)
         Me.PickedList.Name = "PickedList"
-        Me.PickedList.Size = New System.Drawing.Size(100, 20)
+        Me.PickedList.Size = New System.Drawing.Size(125, 20)
         Me.PickedList.TabIndex = 8
         '
         'StartBox
         '
-        Me.StartBox.Location = New System.Drawing.Point(207, 9)
+        Me.StartBox.Location = New System.Drawing.Point(304, 20)
         Me.StartBox.Name = "StartBox"
-        Me.StartBox.Size = New System.Drawing.Size(32, 20)
+        Me.StartBox.Size = New System.Drawing.Size(40, 20)
         Me.StartBox.TabIndex = 9
         '
         'StopBox
         '
         Me.StopBox.AutoSize = True
-        Me.StopBox.Location = New System.Drawing.Point(499, 11)
+        Me.StopBox.Location = New System.Drawing.Point(525, 4)
         Me.StopBox.Name = "StopBox"
         Me.StopBox.Size = New System.Drawing.Size(48, 17)
         Me.StopBox.TabIndex = 10
@@ -138,7 +146,7 @@ Partial Class Spiraz
         'ClearCheckBox
         '
         Me.ClearCheckBox.AutoSize = True
-        Me.ClearCheckBox.Location = New System.Drawing.Point(499, 34)
+        Me.ClearCheckBox.Location = New System.Drawing.Point(525, 22)
         Me.ClearCheckBox.Name = "ClearCheckBox"
         Me.ClearCheckBox.Size = New System.Drawing.Size(49, 17)
         Me.ClearCheckBox.TabIndex = 11
@@ -148,7 +156,7 @@ Partial Class Spiraz
         'PenButton
         '
         Me.PenButton.AutoSize = True
-        Me.PenButton.Location = New System.Drawing.Point(553, 11)
+        Me.PenButton.Location = New System.Drawing.Point(610, 4)
         Me.PenButton.Name = "PenButton"
         Me.PenButton.Size = New System.Drawing.Size(15, 14)
         Me.PenButton.TabIndex = 12
@@ -157,7 +165,7 @@ Partial Class Spiraz
         'OneColourButton
         '
         Me.OneColourButton.AutoSize = True
-        Me.OneColourButton.Location = New System.Drawing.Point(567, 34)
+        Me.OneColourButton.Location = New System.Drawing.Point(660, 22)
         Me.OneColourButton.Name = "OneColourButton"
         Me.OneColourButton.Size = New System.Drawing.Size(15, 14)
         Me.OneColourButton.TabIndex = 13
@@ -166,7 +174,7 @@ Partial Class Spiraz
         'RainbowButton
         '
         Me.RainbowButton.AutoSize = True
-        Me.RainbowButton.Location = New System.Drawing.Point(575, 11)
+        Me.RainbowButton.Location = New System.Drawing.Point(660, 4)
         Me.RainbowButton.Name = "RainbowButton"
         Me.RainbowButton.Size = New System.Drawing.Size(15, 14)
         Me.RainbowButton.TabIndex = 14
@@ -175,7 +183,7 @@ Partial Class Spiraz
         'BlackButton
         '
         Me.BlackButton.AutoSize = True
-        Me.BlackButton.Location = New System.Drawing.Point(589, 30)
+        Me.BlackButton.Location = New System.Drawing.Point(760, 4)
         Me.BlackButton.Name = "BlackButton"
         Me.BlackButton.Size = New System.Drawing.Size(15, 14)
         Me.BlackButton.TabIndex = 15
@@ -184,7 +192,7 @@ Partial Class Spiraz
         'PickedButton
         '
         Me.PickedButton.AutoSize = True
-        Me.PickedButton.Location = New System.Drawing.Point(607, 8)
+        Me.PickedButton.Location = New System.Drawing.Point(660, 40)
         Me.PickedButton.Name = "PickedButton"
         Me.PickedButton.Size = New System.Drawing.Size(15, 14)
         Me.PickedButton.TabIndex = 16
@@ -193,7 +201,7 @@ Partial Class Spiraz
         'LeftButton
         '
         Me.LeftButton.AutoSize = True
-        Me.LeftButton.Location = New System.Drawing.Point(268, 3)
+        Me.LeftButton.Location = New System.Drawing.Point(356, 4)
         Me.LeftButton.Name = "LeftButton"
         Me.LeftButton.Size = New System.Drawing.Size(43, 17)
         Me.LeftButton.TabIndex = 19
@@ -204,7 +212,7 @@ Partial Class Spiraz
         'MiddleButton
         '
         Me.MiddleButton.AutoSize = True
-        Me.MiddleButton.Location = New System.Drawing.Point(268, 16)
+        Me.MiddleButton.Location = New System.Drawing.Point(356, 22)
         Me.MiddleButton.Name = "MiddleButton"
         Me.MiddleButton.Size = New System.Drawing.Size(56, 17)
         Me.MiddleButton.TabIndex = 20
@@ -215,7 +223,7 @@ Partial Class Spiraz
         'RightButton
         '
         Me.RightButton.AutoSize = True
-        Me.RightButton.Location = New System.Drawing.Point(268, 30)
+        Me.RightButton.Location = New System.Drawing.Point(356, 40)
         Me.RightButton.Name = "RightButton"
         Me.RightButton.Size = New System.Drawing.Size(50, 17)
         Me.RightButton.TabIndex = 21
@@ -226,7 +234,7 @@ Partial Class Spiraz
         'RadioButton1
         '
         Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(331, 4)
+        Me.RadioButton1.Location = New System.Drawing.Point(590, 4)
         Me.RadioButton1.Name = "RadioButton1"
         Me.RadioButton1.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton1.TabIndex = 22
@@ -235,15 +243,15 @@ Partial Class Spiraz
         '
         'PickedVals
         '
-        Me.PickedVals.Location = New System.Drawing.Point(12, 34)
+        Me.PickedVals.Location = New System.Drawing.Point(12, 46)
         Me.PickedVals.Name = "PickedVals"
-        Me.PickedVals.Size = New System.Drawing.Size(100, 20)
+        Me.PickedVals.Size = New System.Drawing.Size(332, 20)
         Me.PickedVals.TabIndex = 23
         '
         'SystemButton
         '
         Me.SystemButton.AutoSize = True
-        Me.SystemButton.Location = New System.Drawing.Point(331, 37)
+        Me.SystemButton.Location = New System.Drawing.Point(590, 22)
         Me.SystemButton.Name = "SystemButton"
         Me.SystemButton.Size = New System.Drawing.Size(14, 13)
         Me.SystemButton.TabIndex = 24
@@ -253,7 +261,7 @@ Partial Class Spiraz
         'PickColours
         '
         Me.PickColours.AutoSize = True
-        Me.PickColours.Location = New System.Drawing.Point(378, 49)
+        Me.PickColours.Location = New System.Drawing.Point(430, 40)
         Me.PickColours.Name = "PickColours"
         Me.PickColours.Size = New System.Drawing.Size(81, 17)
         Me.PickColours.TabIndex = 25
@@ -262,7 +270,7 @@ Partial Class Spiraz
         '
         'DemoButton
         '
-        Me.DemoButton.Location = New System.Drawing.Point(638, 24)
+        Me.DemoButton.Location = New System.Drawing.Point(1050, 4)
         Me.DemoButton.Name = "DemoButton"
         Me.DemoButton.Size = New System.Drawing.Size(75, 23)
         Me.DemoButton.TabIndex = 26
@@ -272,7 +280,7 @@ Partial Class Spiraz
         'Epitrochoid
         '
         Me.Epitrochoid.AutoSize = True
-        Me.Epitrochoid.Location = New System.Drawing.Point(380, 26)
+        Me.Epitrochoid.Location = New System.Drawing.Point(430, 22)
         Me.Epitrochoid.Name = "Epitrochoid"
         Me.Epitrochoid.Size = New System.Drawing.Size(79, 17)
         Me.Epitrochoid.TabIndex = 18
@@ -282,18 +290,91 @@ Partial Class Spiraz
         'Hypotrochoid
         '
         Me.Hypotrochoid.AutoSize = True
-        Me.Hypotrochoid.Location = New System.Drawing.Point(380, 4)
+        Me.Hypotrochoid.Location = New System.Drawing.Point(430, 4)
         Me.Hypotrochoid.Name = "Hypotrochoid"
         Me.Hypotrochoid.Size = New System.Drawing.Size(89, 17)
         Me.Hypotrochoid.TabIndex = 17
         Me.Hypotrochoid.Text = "Hypotrochoid"
         Me.Hypotrochoid.UseVisualStyleBackColor = True
         '
+        'DrawButton
+        '
+        Me.DrawButton.Location = New System.Drawing.Point(1130, 4)
+        Me.DrawButton.Name = "DrawButton"
+        Me.DrawButton.Size = New System.Drawing.Size(75, 23)
+        Me.DrawButton.TabIndex = 27
+        Me.DrawButton.Text = "Draw"
+        Me.DrawButton.UseVisualStyleBackColor = True
+        '
+        'CyclesLabel
+        '
+        Me.CyclesLabel.AutoSize = True
+        Me.CyclesLabel.Location = New System.Drawing.Point(12, 4)
+        Me.CyclesLabel.Name = "CyclesLabel"
+        Me.CyclesLabel.TabIndex = 28
+        Me.CyclesLabel.Text = "Cycles"
+        '
+        'LoopsLabel
+        '
+        Me.LoopsLabel.AutoSize = True
+        Me.LoopsLabel.Location = New System.Drawing.Point(56, 4)
+        Me.LoopsLabel.Name = "LoopsLabel"
+        Me.LoopsLabel.TabIndex = 29
+        Me.LoopsLabel.Text = "Loops"
+        '
+        'RadiusLabel
+        '
+        Me.RadiusLabel.AutoSize = True
+        Me.RadiusLabel.Location = New System.Drawing.Point(100, 4)
+        Me.RadiusLabel.Name = "RadiusLabel"
+        Me.RadiusLabel.TabIndex = 30
+        Me.RadiusLabel.Text = "Radius"
+        '
+        'SmoothnessLabel
+        '
+        Me.SmoothnessLabel.AutoSize = True
+        Me.SmoothnessLabel.Location = New System.Drawing.Point(144, 4)
+        Me.SmoothnessLabel.Name = "SmoothnessLabel"
+        Me.SmoothnessLabel.TabIndex = 31
+        Me.SmoothnessLabel.Text = "Smoothness"
+        '
+        'DrawnLabel
+        '
+        Me.DrawnLabel.AutoSize = True
+        Me.DrawnLabel.Location = New System.Drawing.Point(212, 4)
+        Me.DrawnLabel.Name = "DrawnLabel"
+        Me.DrawnLabel.TabIndex = 32
+        Me.DrawnLabel.Text = "%Drawn"
+        '
+        'HoleLabel
+        '
+        Me.HoleLabel.AutoSize = True
+        Me.HoleLabel.Location = New System.Drawing.Point(260, 4)
+        Me.HoleLabel.Name = "HoleLabel"
+        Me.HoleLabel.TabIndex = 33
+        Me.HoleLabel.Text = "%Hole"
+        '
+        'StartLabel
+        '
+        Me.StartLabel.AutoSize = True
+        Me.StartLabel.Location = New System.Drawing.Point(304, 4)
+        Me.StartLabel.Name = "StartLabel"
+        Me.StartLabel.TabIndex = 34
+        Me.StartLabel.Text = "%Start"
+        '
         'Spiraz
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1287, 861)
+        Me.ClientSize = New System.Drawing.Size(1287, 876)
+        Me.Controls.Add(Me.DrawButton)
+        Me.Controls.Add(Me.CyclesLabel)
+        Me.Controls.Add(Me.LoopsLabel)
+        Me.Controls.Add(Me.RadiusLabel)
+        Me.Controls.Add(Me.SmoothnessLabel)
+        Me.Controls.Add(Me.DrawnLabel)
+        Me.Controls.Add(Me.HoleLabel)
+        Me.Controls.Add(Me.StartLabel)
         Me.Controls.Add(Me.DemoButton)
         Me.Controls.Add(Me.PickColours)
         Me.Controls.Add(Me.SystemButton)
@@ -355,5 +436,13 @@ Partial Class Spiraz
     Friend WithEvents DemoButton As System.Windows.Forms.Button
     Friend WithEvents Epitrochoid As System.Windows.Forms.CheckBox
     Friend WithEvents Hypotrochoid As System.Windows.Forms.CheckBox
+    Friend WithEvents DrawButton As System.Windows.Forms.Button
+    Friend WithEvents CyclesLabel As System.Windows.Forms.Label
+    Friend WithEvents LoopsLabel As System.Windows.Forms.Label
+    Friend WithEvents RadiusLabel As System.Windows.Forms.Label
+    Friend WithEvents SmoothnessLabel As System.Windows.Forms.Label
+    Friend WithEvents DrawnLabel As System.Windows.Forms.Label
+    Friend WithEvents HoleLabel As System.Windows.Forms.Label
+    Friend WithEvents StartLabel As System.Windows.Forms.Label
 
 End Class

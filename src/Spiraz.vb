@@ -450,6 +450,17 @@ Public Class Spiraz
             g.DrawString("Finished Demo", demoFont, blueBrush, x, y + 45)
         End If
     End Sub
+    ''' <summary>
+    ''' Draws the entries from the colour last chosen in the palette in use, then shows their
+    ''' settings in PickedVals in the keyword form that runParameters reads.
+    ''' </summary>
+    Private Sub drawButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrawButton.Click
+        Dim parameters As String = ""
+        If PenButton.Checked Then colourIndex = pencolourindex Else colourIndex = systemcolourindex
+        drawPattern(colourIndex)
+        setParameters(parameters)
+        PickedVals.Text() = parameters
+    End Sub
     Private Sub mySleep(ByVal dwMilliseconds As Long)
         ' Once stopped, the waits are skipped as well, so the demo runs to its end quickly.
         If Not (StopBox.Checked) Then Sleep(dwMilliseconds)
@@ -568,7 +579,9 @@ Public Class Spiraz
             centrex = mousee.X
             centrey = mousee.Y
             infoLabel.Text() = "The centre X Position is " & centrex & "     The centre Y Position is " & centrey
-            LeftButton.Checked() = Not MiddleButton.Checked() = RightButton.Checked()
+            LeftButton.Checked() = False
+            MiddleButton.Checked() = False
+            RightButton.Checked() = False
         End If
     End Sub
     Private Sub stopButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -1,6 +1,29 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-''' <summary>Reads back what the form drew on screen.</summary>
+''' <summary>Opens the form as the program does, fills its entries and reads back what it drew on screen.</summary>
 Module OnScreen
+    Function Opened() As WindowsApplication2.Spiraz
+        Opened = New WindowsApplication2.Spiraz()
+        Opened.Show()
+        Application.DoEvents()
+    End Function
+
+    ''' <summary>By default the entries of the issue's example.</summary>
+    Sub Enter(form As WindowsApplication2.Spiraz, Optional cycles As String = "10", Optional loops As String = "3",
+              Optional radius As String = "180", Optional smoothness As String = "3000", Optional drawn As String = "100",
+              Optional hole As String = "40", Optional start As String = "0")
+        form.CyclesBox.Text = cycles
+        form.LoopsBox.Text = loops
+        form.RadiusBox.Text = radius
+        form.SmoothnessBox.Text = smoothness
+        form.ToDo.Text = drawn
+        form.HoleBox.Text = hole
+        form.StartBox.Text = start
+    End Sub
+
+    Function Around(x As Integer, y As Integer, reach As Integer) As Rectangle
+        Return New Rectangle(x - reach, y - reach, 2 * reach, 2 * reach)
+    End Function
+
     Function Shot(box As Control, area As Rectangle) As Bitmap
         Dim picture As New Bitmap(area.Width, area.Height)
         Using canvas = Graphics.FromImage(picture)
@@ -16,5 +39,11 @@ Module OnScreen
                 If fits(picture.GetPixel(x, y)) Then Count += 1
             Next
         Next
+    End Function
+
+    ''' <summary>How many pixels of an area of the picture are drawn on.</summary>
+    Function Inked(form As WindowsApplication2.Spiraz, area As Rectangle) As Integer
+        Dim background = form.PictureBox1.BackColor.ToArgb()
+        Return Count(Shot(form.PictureBox1, area), Function(c) c.ToArgb() <> background)
     End Function
 End Module
