@@ -34,15 +34,14 @@ Partial Class Spiraz
         Me.StartBox = New System.Windows.Forms.TextBox()
         Me.StopBox = New System.Windows.Forms.CheckBox()
         Me.ClearCheckBox = New System.Windows.Forms.CheckBox()
-        Me.PenButton = New System.Windows.Forms.CheckBox()
+        Me.PenButton = New System.Windows.Forms.RadioButton()
         Me.OneColourButton = New System.Windows.Forms.CheckBox()
         Me.RainbowButton = New System.Windows.Forms.CheckBox()
-        Me.BlackButton = New System.Windows.Forms.CheckBox()
+        Me.BlackButton = New System.Windows.Forms.RadioButton()
         Me.PickedButton = New System.Windows.Forms.CheckBox()
         Me.LeftButton = New System.Windows.Forms.RadioButton()
         Me.MiddleButton = New System.Windows.Forms.RadioButton()
         Me.RightButton = New System.Windows.Forms.RadioButton()
-        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
         Me.PickedVals = New System.Windows.Forms.TextBox()
         Me.SystemButton = New System.Windows.Forms.RadioButton()
         Me.PickColours = New System.Windows.Forms.CheckBox()
@@ -50,6 +49,15 @@ Partial Class Spiraz
         Me.Epitrochoid = New System.Windows.Forms.CheckBox()
         Me.Hypotrochoid = New System.Windows.Forms.CheckBox()
         Me.DrawButton = New System.Windows.Forms.Button()
+        Me.PalettePanel = New System.Windows.Forms.Panel()
+        Me.ColourPanel = New System.Windows.Forms.Panel()
+        Me.RedButton = New System.Windows.Forms.RadioButton()
+        Me.OrangeButton = New System.Windows.Forms.RadioButton()
+        Me.YellowButton = New System.Windows.Forms.RadioButton()
+        Me.GreenButton = New System.Windows.Forms.RadioButton()
+        Me.CyanButton = New System.Windows.Forms.RadioButton()
+        Me.BlueButton = New System.Windows.Forms.RadioButton()
+        Me.MagentaButton = New System.Windows.Forms.RadioButton()
         Me.CyclesLabel = New System.Windows.Forms.Label()
         Me.LoopsLabel = New System.Windows.Forms.Label()
         Me.RadiusLabel = New System.Windows.Forms.Label()
@@ -58,6 +66,8 @@ Partial Class Spiraz
         Me.HoleLabel = New System.Windows.Forms.Label()
         Me.StartLabel = New System.Windows.Forms.Label()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PalettePanel.SuspendLayout()
+        Me.ColourPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         'PictureBox1
@@ -156,10 +166,12 @@ Partial Class Spiraz
         'PenButton
         '
         Me.PenButton.AutoSize = True
-        Me.PenButton.Location = New System.Drawing.Point(610, 4)
+        Me.PenButton.Location = New System.Drawing.Point(0, 2)
         Me.PenButton.Name = "PenButton"
-        Me.PenButton.Size = New System.Drawing.Size(15, 14)
+        Me.PenButton.Size = New System.Drawing.Size(14, 13)
         Me.PenButton.TabIndex = 12
+        Me.PenButton.TabStop = True
+        Me.PenButton.Text = "Pen"
         Me.PenButton.UseVisualStyleBackColor = True
         '
         'OneColourButton
@@ -169,6 +181,7 @@ Partial Class Spiraz
         Me.OneColourButton.Name = "OneColourButton"
         Me.OneColourButton.Size = New System.Drawing.Size(15, 14)
         Me.OneColourButton.TabIndex = 13
+        Me.OneColourButton.Text = "One colour"
         Me.OneColourButton.UseVisualStyleBackColor = True
         '
         'RainbowButton
@@ -178,15 +191,18 @@ Partial Class Spiraz
         Me.RainbowButton.Name = "RainbowButton"
         Me.RainbowButton.Size = New System.Drawing.Size(15, 14)
         Me.RainbowButton.TabIndex = 14
+        Me.RainbowButton.Text = "Rainbow"
         Me.RainbowButton.UseVisualStyleBackColor = True
         '
         'BlackButton
         '
         Me.BlackButton.AutoSize = True
-        Me.BlackButton.Location = New System.Drawing.Point(760, 4)
+        Me.BlackButton.Location = New System.Drawing.Point(235, 20)
         Me.BlackButton.Name = "BlackButton"
-        Me.BlackButton.Size = New System.Drawing.Size(15, 14)
+        Me.BlackButton.Size = New System.Drawing.Size(14, 13)
         Me.BlackButton.TabIndex = 15
+        Me.BlackButton.TabStop = True
+        Me.BlackButton.Text = "Black"
         Me.BlackButton.UseVisualStyleBackColor = True
         '
         'PickedButton
@@ -196,6 +212,7 @@ Partial Class Spiraz
         Me.PickedButton.Name = "PickedButton"
         Me.PickedButton.Size = New System.Drawing.Size(15, 14)
         Me.PickedButton.TabIndex = 16
+        Me.PickedButton.Text = "Picked"
         Me.PickedButton.UseVisualStyleBackColor = True
         '
         'LeftButton
@@ -231,16 +248,6 @@ Partial Class Spiraz
         Me.RightButton.Text = "Right"
         Me.RightButton.UseVisualStyleBackColor = True
         '
-        'RadioButton1
-        '
-        Me.RadioButton1.AutoSize = True
-        Me.RadioButton1.Location = New System.Drawing.Point(590, 4)
-        Me.RadioButton1.Name = "RadioButton1"
-        Me.RadioButton1.Size = New System.Drawing.Size(14, 13)
-        Me.RadioButton1.TabIndex = 22
-        Me.RadioButton1.TabStop = True
-        Me.RadioButton1.UseVisualStyleBackColor = True
-        '
         'PickedVals
         '
         Me.PickedVals.Location = New System.Drawing.Point(12, 46)
@@ -251,11 +258,13 @@ Partial Class Spiraz
         'SystemButton
         '
         Me.SystemButton.AutoSize = True
-        Me.SystemButton.Location = New System.Drawing.Point(590, 22)
+        Me.SystemButton.Checked = True
+        Me.SystemButton.Location = New System.Drawing.Point(0, 20)
         Me.SystemButton.Name = "SystemButton"
         Me.SystemButton.Size = New System.Drawing.Size(14, 13)
         Me.SystemButton.TabIndex = 24
         Me.SystemButton.TabStop = True
+        Me.SystemButton.Text = "System"
         Me.SystemButton.UseVisualStyleBackColor = True
         '
         'PickColours
@@ -265,12 +274,12 @@ Partial Class Spiraz
         Me.PickColours.Name = "PickColours"
         Me.PickColours.Size = New System.Drawing.Size(81, 17)
         Me.PickColours.TabIndex = 25
-        Me.PickColours.Text = "CheckBox1"
+        Me.PickColours.Text = "Pick colours"
         Me.PickColours.UseVisualStyleBackColor = True
         '
         'DemoButton
         '
-        Me.DemoButton.Location = New System.Drawing.Point(1050, 4)
+        Me.DemoButton.Location = New System.Drawing.Point(1070, 4)
         Me.DemoButton.Name = "DemoButton"
         Me.DemoButton.Size = New System.Drawing.Size(75, 23)
         Me.DemoButton.TabIndex = 26
@@ -299,7 +308,7 @@ Partial Class Spiraz
         '
         'DrawButton
         '
-        Me.DrawButton.Location = New System.Drawing.Point(1130, 4)
+        Me.DrawButton.Location = New System.Drawing.Point(1150, 4)
         Me.DrawButton.Name = "DrawButton"
         Me.DrawButton.Size = New System.Drawing.Size(75, 23)
         Me.DrawButton.TabIndex = 27
@@ -362,12 +371,115 @@ Partial Class Spiraz
         Me.StartLabel.TabIndex = 34
         Me.StartLabel.Text = "%Start"
         '
+        'PalettePanel
+        '
+        Me.PalettePanel.Controls.Add(Me.PenButton)
+        Me.PalettePanel.Controls.Add(Me.SystemButton)
+        Me.PalettePanel.Location = New System.Drawing.Point(590, 2)
+        Me.PalettePanel.Name = "PalettePanel"
+        Me.PalettePanel.Size = New System.Drawing.Size(64, 40)
+        Me.PalettePanel.TabIndex = 35
+        '
+        'ColourPanel
+        '
+        Me.ColourPanel.Controls.Add(Me.RedButton)
+        Me.ColourPanel.Controls.Add(Me.OrangeButton)
+        Me.ColourPanel.Controls.Add(Me.YellowButton)
+        Me.ColourPanel.Controls.Add(Me.GreenButton)
+        Me.ColourPanel.Controls.Add(Me.CyanButton)
+        Me.ColourPanel.Controls.Add(Me.BlueButton)
+        Me.ColourPanel.Controls.Add(Me.MagentaButton)
+        Me.ColourPanel.Controls.Add(Me.BlackButton)
+        Me.ColourPanel.Location = New System.Drawing.Point(760, 2)
+        Me.ColourPanel.Name = "ColourPanel"
+        Me.ColourPanel.Size = New System.Drawing.Size(300, 40)
+        Me.ColourPanel.TabIndex = 36
+        '
+        'RedButton
+        '
+        Me.RedButton.AutoSize = True
+        Me.RedButton.Location = New System.Drawing.Point(0, 2)
+        Me.RedButton.Name = "RedButton"
+        Me.RedButton.Size = New System.Drawing.Size(14, 13)
+        Me.RedButton.TabIndex = 37
+        Me.RedButton.TabStop = True
+        Me.RedButton.Text = "Red"
+        Me.RedButton.UseVisualStyleBackColor = True
+        '
+        'OrangeButton
+        '
+        Me.OrangeButton.AutoSize = True
+        Me.OrangeButton.Location = New System.Drawing.Point(75, 2)
+        Me.OrangeButton.Name = "OrangeButton"
+        Me.OrangeButton.Size = New System.Drawing.Size(14, 13)
+        Me.OrangeButton.TabIndex = 38
+        Me.OrangeButton.TabStop = True
+        Me.OrangeButton.Text = "Orange"
+        Me.OrangeButton.UseVisualStyleBackColor = True
+        '
+        'YellowButton
+        '
+        Me.YellowButton.AutoSize = True
+        Me.YellowButton.Location = New System.Drawing.Point(155, 2)
+        Me.YellowButton.Name = "YellowButton"
+        Me.YellowButton.Size = New System.Drawing.Size(14, 13)
+        Me.YellowButton.TabIndex = 39
+        Me.YellowButton.TabStop = True
+        Me.YellowButton.Text = "Yellow"
+        Me.YellowButton.UseVisualStyleBackColor = True
+        '
+        'GreenButton
+        '
+        Me.GreenButton.AutoSize = True
+        Me.GreenButton.Location = New System.Drawing.Point(235, 2)
+        Me.GreenButton.Name = "GreenButton"
+        Me.GreenButton.Size = New System.Drawing.Size(14, 13)
+        Me.GreenButton.TabIndex = 40
+        Me.GreenButton.TabStop = True
+        Me.GreenButton.Text = "Green"
+        Me.GreenButton.UseVisualStyleBackColor = True
+        '
+        'CyanButton
+        '
+        Me.CyanButton.AutoSize = True
+        Me.CyanButton.Location = New System.Drawing.Point(0, 20)
+        Me.CyanButton.Name = "CyanButton"
+        Me.CyanButton.Size = New System.Drawing.Size(14, 13)
+        Me.CyanButton.TabIndex = 41
+        Me.CyanButton.TabStop = True
+        Me.CyanButton.Text = "Cyan"
+        Me.CyanButton.UseVisualStyleBackColor = True
+        '
+        'BlueButton
+        '
+        Me.BlueButton.AutoSize = True
+        Me.BlueButton.Location = New System.Drawing.Point(75, 20)
+        Me.BlueButton.Name = "BlueButton"
+        Me.BlueButton.Size = New System.Drawing.Size(14, 13)
+        Me.BlueButton.TabIndex = 42
+        Me.BlueButton.TabStop = True
+        Me.BlueButton.Text = "Blue"
+        Me.BlueButton.UseVisualStyleBackColor = True
+        '
+        'MagentaButton
+        '
+        Me.MagentaButton.AutoSize = True
+        Me.MagentaButton.Location = New System.Drawing.Point(155, 20)
+        Me.MagentaButton.Name = "MagentaButton"
+        Me.MagentaButton.Size = New System.Drawing.Size(14, 13)
+        Me.MagentaButton.TabIndex = 43
+        Me.MagentaButton.TabStop = True
+        Me.MagentaButton.Text = "Magenta"
+        Me.MagentaButton.UseVisualStyleBackColor = True
+        '
         'Spiraz
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1287, 876)
         Me.Controls.Add(Me.DrawButton)
+        Me.Controls.Add(Me.PalettePanel)
+        Me.Controls.Add(Me.ColourPanel)
         Me.Controls.Add(Me.CyclesLabel)
         Me.Controls.Add(Me.LoopsLabel)
         Me.Controls.Add(Me.RadiusLabel)
@@ -377,19 +489,15 @@ Partial Class Spiraz
         Me.Controls.Add(Me.StartLabel)
         Me.Controls.Add(Me.DemoButton)
         Me.Controls.Add(Me.PickColours)
-        Me.Controls.Add(Me.SystemButton)
         Me.Controls.Add(Me.PickedVals)
-        Me.Controls.Add(Me.RadioButton1)
         Me.Controls.Add(Me.RightButton)
         Me.Controls.Add(Me.MiddleButton)
         Me.Controls.Add(Me.LeftButton)
         Me.Controls.Add(Me.Epitrochoid)
         Me.Controls.Add(Me.Hypotrochoid)
         Me.Controls.Add(Me.PickedButton)
-        Me.Controls.Add(Me.BlackButton)
         Me.Controls.Add(Me.RainbowButton)
         Me.Controls.Add(Me.OneColourButton)
-        Me.Controls.Add(Me.PenButton)
         Me.Controls.Add(Me.ClearCheckBox)
         Me.Controls.Add(Me.StopBox)
         Me.Controls.Add(Me.StartBox)
@@ -405,6 +513,10 @@ Partial Class Spiraz
         Me.Name = "Spiraz"
         Me.Text = "Form1"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PalettePanel.ResumeLayout(False)
+        Me.PalettePanel.PerformLayout()
+        Me.ColourPanel.ResumeLayout(False)
+        Me.ColourPanel.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -421,15 +533,14 @@ Partial Class Spiraz
     Friend WithEvents StartBox As System.Windows.Forms.TextBox
     Friend WithEvents StopBox As System.Windows.Forms.CheckBox
     Friend WithEvents ClearCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents PenButton As System.Windows.Forms.CheckBox
+    Friend WithEvents PenButton As System.Windows.Forms.RadioButton
     Friend WithEvents OneColourButton As System.Windows.Forms.CheckBox
     Friend WithEvents RainbowButton As System.Windows.Forms.CheckBox
-    Friend WithEvents BlackButton As System.Windows.Forms.CheckBox
+    Friend WithEvents BlackButton As System.Windows.Forms.RadioButton
     Friend WithEvents PickedButton As System.Windows.Forms.CheckBox
     Friend WithEvents LeftButton As System.Windows.Forms.RadioButton
     Friend WithEvents MiddleButton As System.Windows.Forms.RadioButton
     Friend WithEvents RightButton As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
     Friend WithEvents PickedVals As System.Windows.Forms.TextBox
     Friend WithEvents SystemButton As System.Windows.Forms.RadioButton
     Friend WithEvents PickColours As System.Windows.Forms.CheckBox
@@ -437,6 +548,15 @@ Partial Class Spiraz
     Friend WithEvents Epitrochoid As System.Windows.Forms.CheckBox
     Friend WithEvents Hypotrochoid As System.Windows.Forms.CheckBox
     Friend WithEvents DrawButton As System.Windows.Forms.Button
+    Friend WithEvents PalettePanel As System.Windows.Forms.Panel
+    Friend WithEvents ColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents RedButton As System.Windows.Forms.RadioButton
+    Friend WithEvents OrangeButton As System.Windows.Forms.RadioButton
+    Friend WithEvents YellowButton As System.Windows.Forms.RadioButton
+    Friend WithEvents GreenButton As System.Windows.Forms.RadioButton
+    Friend WithEvents CyanButton As System.Windows.Forms.RadioButton
+    Friend WithEvents BlueButton As System.Windows.Forms.RadioButton
+    Friend WithEvents MagentaButton As System.Windows.Forms.RadioButton
     Friend WithEvents CyclesLabel As System.Windows.Forms.Label
     Friend WithEvents LoopsLabel As System.Windows.Forms.Label
     Friend WithEvents RadiusLabel As System.Windows.Forms.Label

@@ -286,15 +286,19 @@ Public Class Spiraz
                     PickedButton.Checked() = True
                     PickColours.Checked = True
                 Case "Red"
-                    Redval = True
+                    RedButton.Checked = True
                 Case "Orange"
-                    Orangeval = True
+                    OrangeButton.Checked = True
                 Case "Yellow"
-                    yellowval = True
+                    YellowButton.Checked = True
                 Case "Green"
-                    greenval = True
+                    GreenButton.Checked = True
                 Case "Cyan"
+                    CyanButton.Checked = True
+                Case "Blue"
+                    BlueButton.Checked = True
                 Case "Magenta"
+                    MagentaButton.Checked = True
                 Case "Black"
                     BlackButton.Checked = True
             End Select
@@ -520,6 +524,12 @@ Public Class Spiraz
     ByVal penStart As Integer, systemStart As Integer, systemStop As Integer)
         Dim i As Integer
         Dim j As Integer
+        ' Under Mono, a mouse press that gives a colour button the focus checks it before the click
+        ' does: that check is undone here, so that the click picks the colour once.
+        If MouseButtons <> MouseButtons.None Then
+            pickButton.Checked = False
+            Exit Sub
+        End If
         pencolourindex = penindex
         systemcolourindex = systemindex
 
@@ -549,6 +559,30 @@ Public Class Spiraz
                 pickButton.Checked = False
             End If
         End If
+    End Sub
+    Private Sub redButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RedButton.CheckedChanged
+        If RedButton.Checked Then SelectColour(RedButton, 1, 0, "Red ", 0, 65, 74)
+    End Sub
+    Private Sub orangeButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrangeButton.CheckedChanged
+        If OrangeButton.Checked Then SelectColour(OrangeButton, 3, 9, "Orange ", 2, 5, 14)
+    End Sub
+    Private Sub yellowButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles YellowButton.CheckedChanged
+        If YellowButton.Checked Then SelectColour(YellowButton, 6, 15, "Yellow ", 5, 12, 21)
+    End Sub
+    Private Sub greenButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GreenButton.CheckedChanged
+        If GreenButton.Checked Then SelectColour(GreenButton, 8, 30, "Green ", 8, 25, 34)
+    End Sub
+    Private Sub cyanButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CyanButton.CheckedChanged
+        If CyanButton.Checked Then SelectColour(CyanButton, 13, 40, "Cyan ", 11, 35, 44)
+    End Sub
+    Private Sub blueButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlueButton.CheckedChanged
+        If BlueButton.Checked Then SelectColour(BlueButton, 15, 50, "Blue ", 14, 45, 54)
+    End Sub
+    Private Sub magentaButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MagentaButton.CheckedChanged
+        If MagentaButton.Checked Then SelectColour(MagentaButton, 20, 60, "Magenta ", 19, 55, 64)
+    End Sub
+    Private Sub blackButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlackButton.CheckedChanged
+        If BlackButton.Checked Then SelectColour(BlackButton, penColourMod, systemColourMod, "Black ", 0, 0, 0)
     End Sub
     Private Sub leftButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LeftButton.CheckedChanged
         If LeftButton.Checked Then

@@ -33,6 +33,7 @@ Public Class DemoTests
             Assert.InRange(OnScreen.Count(firstScene, Function(c) c.R = 255 AndAlso c.B = 0 AndAlso c.G < 230), 2000, 360000)
             Assert.InRange(clock.Elapsed.TotalSeconds, 5, 30)
             Assert.False(form.StopBox.Checked)
+            Assert.True(form.YellowButton.Checked)
         End Using
     End Sub
 End Class

@@ -58,14 +58,7 @@ Public Class DrawTests
             Dim epitrochoid = OnScreen.Shot(form.PictureBox1, OnScreen.Around(640, 340, 300))
             form.Hypotrochoid.Checked = True
             Assert.False(form.Epitrochoid.Checked)
-
-            Dim differing = 0
-            For x = 0 To 599
-                For y = 0 To 599
-                    If hypotrochoid.GetPixel(x, y) <> epitrochoid.GetPixel(x, y) Then differing += 1
-                Next
-            Next
-            Assert.InRange(differing, 2000, 360000)
+            Assert.InRange(OnScreen.Differing(hypotrochoid, epitrochoid), 2000, 360000)
         End Using
     End Sub
 

@@ -41,6 +41,15 @@ Module OnScreen
         Next
     End Function
 
+    Function Differing(picture As Bitmap, other As Bitmap) As Integer
+        Differing = 0
+        For x = 0 To picture.Width - 1
+            For y = 0 To picture.Height - 1
+                If picture.GetPixel(x, y) <> other.GetPixel(x, y) Then Differing += 1
+            Next
+        Next
+    End Function
+
     ''' <summary>How many pixels of an area of the picture are drawn on.</summary>
     Function Inked(form As WindowsApplication2.Spiraz, area As Rectangle) As Integer
         Dim background = form.PictureBox1.BackColor.ToArgb()
