@@ -1,11 +1,4 @@
 Public Class ColourTests
-    Private ReadOnly whole As New Rectangle(0, 0, 1263, 792)
-
-    Private Function Pattern(form As WindowsApplication2.Spiraz) As Bitmap
-        form.DrawButton.PerformClick()
-        Return OnScreen.Shot(form.PictureBox1, OnScreen.Around(640, 340, 300))
-    End Function
-
     <Fact>
     Public Sub PenAndSystemArePaletteButtonsOfTheirOwn()
         Using form = OnScreen.Opened()
@@ -13,9 +6,9 @@ Public Class ColourTests
             form.Epitrochoid.Checked = True
             form.ClearCheckBox.Checked = True
             Assert.True(form.SystemButton.Checked)
-            Dim system = Pattern(form)
+            Dim system = OnScreen.Drawn(form)
             form.PenButton.Checked = True
-            Dim pen = Pattern(form)
+            Dim pen = OnScreen.Drawn(form)
             form.SystemButton.Checked = True
             Assert.False(form.PenButton.Checked)
             form.LeftButton.Checked = True
@@ -23,7 +16,7 @@ Public Class ColourTests
             Assert.True(form.SystemButton.Checked)
 
             Assert.InRange(OnScreen.Differing(system, pen), 2000, 360000)
-            Assert.Equal(0, OnScreen.Differing(system, Pattern(form)))
+            Assert.Equal(0, OnScreen.Differing(system, OnScreen.Drawn(form)))
             Assert.Contains(" System ", form.PickedVals.Text)
         End Using
     End Sub
@@ -35,15 +28,15 @@ Public Class ColourTests
             form.Epitrochoid.Checked = True
             form.OneColourButton.Checked = True
             form.GreenButton.Checked = True
-            Dim greens = OnScreen.Count(Pattern(form), Function(c) c.ToArgb() = Color.FromArgb(0, 255, 0).ToArgb())
+            Dim greens = OnScreen.Count(OnScreen.Drawn(form), Function(c) c.ToArgb() = Color.FromArgb(0, 255, 0).ToArgb())
             Assert.InRange(greens, 2000, 360000)
-            Assert.Equal(greens, OnScreen.Inked(form, whole))
+            Assert.Equal(greens, OnScreen.Inked(form, OnScreen.Whole))
 
             form.ClearCheckBox.Checked = True
             form.PenButton.Checked = True
-            greens = OnScreen.Count(Pattern(form), Function(c) c.ToArgb() = Color.Green.ToArgb())
+            greens = OnScreen.Count(OnScreen.Drawn(form), Function(c) c.ToArgb() = Color.Green.ToArgb())
             Assert.InRange(greens, 2000, 360000)
-            Assert.Equal(greens, OnScreen.Inked(form, whole))
+            Assert.Equal(greens, OnScreen.Inked(form, OnScreen.Whole))
         End Using
     End Sub
 
@@ -60,12 +53,12 @@ Public Class ColourTests
             form.Epitrochoid.Checked = True
 
             ' Red's run of the system rainbow, magenta-red to orange, then Blue's, light blue to violet.
-            Dim drawn = Pattern(form)
+            Dim drawn = OnScreen.Drawn(form)
             Dim reds = OnScreen.Count(drawn, Function(c) c.R = 255 AndAlso c.G <= 90 AndAlso c.B <= 130)
             Dim blues = OnScreen.Count(drawn, Function(c) c.B = 255 AndAlso c.R <= 100 AndAlso c.G <= 130)
             Assert.InRange(reds, 2000, 360000)
             Assert.InRange(blues, 2000, 360000)
-            Assert.Equal(reds + blues, OnScreen.Inked(form, whole))
+            Assert.Equal(reds + blues, OnScreen.Inked(form, OnScreen.Whole))
 
             form.PickColours.Checked = True
             For pick = 1 To 13

@@ -1,18 +1,15 @@
 Public Class DrawTests
-    Private ReadOnly whole As New Rectangle(0, 0, 1263, 792)
-
     <Fact>
     Public Sub DrawPaintsTheEntriesAtTheCentreAndShowsTheirSettings()
         Using form = OnScreen.Opened()
             OnScreen.Enter(form)
             form.Epitrochoid.Checked = True
-            form.DrawButton.PerformClick()
 
             ' The system rainbow's first ten colours, red to orange, around the centre 640, 340.
-            Dim pattern = OnScreen.Shot(form.PictureBox1, OnScreen.Around(640, 340, 300))
+            Dim pattern = OnScreen.Drawn(form)
             Dim reds = OnScreen.Count(pattern, Function(c) c.R = 255 AndAlso c.G < 230 AndAlso c.B = 0)
             Assert.InRange(reds, 5000, 360000)
-            Assert.Equal(reds, OnScreen.Inked(form, whole))
+            Assert.Equal(reds, OnScreen.Inked(form, OnScreen.Whole))
             Assert.StartsWith("Radius 180  Loops 3  Cycles 10  %Hole 40  Smoothness 3000  Hypo(1)/Epitrochoid(-1) -1  %Start 0  %Drawn 100  Clear False  X 640  Y 340  Colour 0", form.PickedVals.Text)
         End Using
     End Sub
@@ -24,13 +21,13 @@ Public Class DrawTests
             form.Hypotrochoid.Checked = True
             form.DrawButton.PerformClick()
             Assert.Equal("ERROR:   One of the entries is not a number!   Do try again....", form.infoLabel.Text)
-            Assert.Equal(0, OnScreen.Inked(form, whole))
+            Assert.Equal(0, OnScreen.Inked(form, OnScreen.Whole))
 
             OnScreen.Enter(form)
             form.StopBox.Checked = True
             form.DrawButton.PerformClick()
             Assert.Equal("STOPPED because Stop was clicked.", form.infoLabel.Text)
-            Assert.Equal(0, OnScreen.Inked(form, whole))
+            Assert.Equal(0, OnScreen.Inked(form, OnScreen.Whole))
             form.StopBox.Checked = False
 
             OnScreen.Enter(form, cycles:="0", smoothness:="100")
@@ -50,12 +47,10 @@ Public Class DrawTests
             OnScreen.Enter(form, smoothness:="300")
             form.ClearCheckBox.Checked = True
             form.Hypotrochoid.Checked = True
-            form.DrawButton.PerformClick()
-            Dim hypotrochoid = OnScreen.Shot(form.PictureBox1, OnScreen.Around(640, 340, 300))
+            Dim hypotrochoid = OnScreen.Drawn(form)
             form.Epitrochoid.Checked = True
             Assert.False(form.Hypotrochoid.Checked)
-            form.DrawButton.PerformClick()
-            Dim epitrochoid = OnScreen.Shot(form.PictureBox1, OnScreen.Around(640, 340, 300))
+            Dim epitrochoid = OnScreen.Drawn(form)
             form.Hypotrochoid.Checked = True
             Assert.False(form.Epitrochoid.Checked)
             Assert.InRange(OnScreen.Differing(hypotrochoid, epitrochoid), 2000, 360000)
@@ -88,7 +83,7 @@ Public Class DrawTests
             Assert.Equal("The centre X Position is 200     The centre Y Position is 150", form.infoLabel.Text)
             Assert.False(form.LeftButton.Checked Or form.MiddleButton.Checked Or form.RightButton.Checked)
             form.DrawButton.PerformClick()
-            Assert.Equal(OnScreen.Inked(form, whole), OnScreen.Inked(form, OnScreen.Around(200, 150, 90)))
+            Assert.Equal(OnScreen.Inked(form, OnScreen.Whole), OnScreen.Inked(form, OnScreen.Around(200, 150, 90)))
             Assert.NotEqual(0, OnScreen.Inked(form, OnScreen.Around(200, 150, 90)))
         End Using
     End Sub

@@ -1,6 +1,9 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 ''' <summary>Opens the form as the program does, fills its entries and reads back what it drew on screen.</summary>
 Module OnScreen
+    ''' <summary>The whole of PictureBox1.</summary>
+    Friend ReadOnly Whole As New Rectangle(0, 0, 1263, 792)
+
     Function Opened() As WindowsApplication2.Spiraz
         Opened = New WindowsApplication2.Spiraz()
         Opened.Show()
@@ -22,6 +25,12 @@ Module OnScreen
 
     Function Around(x As Integer, y As Integer, reach As Integer) As Rectangle
         Return New Rectangle(x - reach, y - reach, 2 * reach, 2 * reach)
+    End Function
+
+    ''' <summary>Clicks Draw and reads back the picture around the centre 640, 340.</summary>
+    Function Drawn(form As WindowsApplication2.Spiraz) As Bitmap
+        form.DrawButton.PerformClick()
+        Return Shot(form.PictureBox1, Around(640, 340, 300))
     End Function
 
     Function Shot(box As Control, area As Rectangle) As Bitmap
