@@ -46,7 +46,7 @@ Public Class Spiraz
     Dim centrey As Integer = 340
     Dim demoFont As Font = New Font("Arial", 14)
     Dim blueBrush As New SolidBrush(Color.Blue)
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)   'allows " Sleep(milliseconds) of waiting - to let eyes see things
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)   'allows " Sleep(milliseconds) of waiting - to let eyes see things
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g = PictureBox1.CreateGraphics()
         makeRainbow()
@@ -429,7 +429,7 @@ Public Class Spiraz
         PictureBox1.Refresh()
         g.DrawString("Now for something really wild!", demoFont, blueBrush, x, y)
         mySleep(2500)
-        runParameters("Radius 160 Loops 1 Cycles 1000 %Hole 0 Smoothness 2 Hypo(1)/Epitrochoid(-1) 1 Clear True X 600 System Rainbow")
+        runParameters("Radius 160 Loops 1 Cycles 1000 %Hole 0 Smoothness 2 Hypo(1)/Epitrochoid(-1) 1 %Drawn 100 Clear True X 600 System Rainbow")
         For i = 1 To 7
             mySleep(500)
             ' Gives Loops 2 with Smoothness 4, up to Loops 128 with Smoothness 256.
@@ -438,7 +438,7 @@ Public Class Spiraz
         g.DrawString("Doubled loops and smoothness each pattern (one thousand cycles)", demoFont, blueBrush, x, y)
         mySleep(4000)
         PictureBox1.Refresh()
-        runParameters("Radius 7 Loops 6 Cycles 60 %Hole 34 Smoothness 10 Hypo(1)/Epitrochoid(-1) -1 Clear False X 600 Pen Rainbow")
+        runParameters("Radius 7 Loops 6 Cycles 60 %Hole 34 Smoothness 10 Hypo(1)/Epitrochoid(-1) -1 %Drawn 100 Clear False X 600 Pen Rainbow")
         runParameters("Radius 20")
         runParameters("Radius 60")
         runParameters("Radius 180 Hypo(1)/Epitrochoid(-1) 1 Black")
@@ -534,8 +534,8 @@ Public Class Spiraz
         systemcolourindex = systemindex
 
         If PickColours.Checked Then
-            ' A pick is refused only when a count equals its maximum.
-            If systemPickedIndex = systemPickedMax Or penPickedIndex = penPickedMax Then
+            ' A pick is refused when its entries would take a count past its maximum.
+            If systemPickedIndex + systemStop - systemStart + 1 > systemPickedMax Or penPickedIndex + If(colourString = "Black ", 1, 3) > penPickedMax Then
                 PickedList.Text() = PickedList.Text() & " MAXED - you can't add any more!"
                 Beep()
             Else

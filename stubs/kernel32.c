@@ -4,7 +4,7 @@
 #include <stdint.h>
 #include <time.h>
 
-void Sleep(int64_t dwMilliseconds)
+void Sleep(uint32_t dwMilliseconds)
 {
     struct timespec wait = { dwMilliseconds / 1000, (dwMilliseconds % 1000) * 1000000L };
     while (nanosleep(&wait, &wait) != 0)

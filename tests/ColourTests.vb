@@ -65,6 +65,15 @@ Public Class ColourTests
                 form.RedButton.Checked = True
             Next
             Assert.Equal(String.Concat(Enumerable.Repeat("Red ", 12)) & " MAXED - you can't add any more!", form.PickedList.Text)
+
+            ' Black adds one entry, so the counts step past the maximum without equalling it.
+            form.PickColours.Checked = False
+            form.PickColours.Checked = True
+            form.BlackButton.Checked = True
+            For pick = 1 To 13
+                form.RedButton.Checked = True
+            Next
+            Assert.Equal("Black " & String.Concat(Enumerable.Repeat("Red ", 11)) & " MAXED - you can't add any more!", form.PickedList.Text)
         End Using
     End Sub
 End Class
