@@ -1,7 +1,8 @@
 Public Class DemoTests
     ''' <summary>
     ''' A timer ticks while the Demo's drawing lets events through. The last tick before the Demo's
-    ''' first pause reads the first scene off the screen; the first tick after it ticks Stop.
+    ''' first pause reads the first scene off the screen and the second scene's colour; the first
+    ''' tick after it ticks Stop, which under Mono may come only once the next scene has begun.
     ''' </summary>
     <Fact>
     Public Sub DemoDrawsItsFirstSceneThenPausesAndStopEndsIt()
@@ -9,6 +10,7 @@ Public Class DemoTests
             form.Show()
             Application.DoEvents()
             Dim firstScene As Bitmap = Nothing
+            Dim yellowTicked As Boolean
             Dim pause As TimeSpan
             Dim clock = Stopwatch.StartNew()
             Dim lastTick = clock.Elapsed
@@ -22,6 +24,7 @@ Public Class DemoTests
                         form.StopBox.Checked = True
                     Else
                         firstScene = OnScreen.Shot(form.PictureBox1, New Rectangle(20, 40, 600, 600))
+                        yellowTicked = form.YellowButton.Checked
                     End If
                 End Sub
             ticker.Start()
@@ -33,7 +36,7 @@ Public Class DemoTests
             Assert.InRange(OnScreen.Count(firstScene, Function(c) c.R = 255 AndAlso c.B = 0 AndAlso c.G < 230), 2000, 360000)
             Assert.InRange(clock.Elapsed.TotalSeconds, 5, 30)
             Assert.False(form.StopBox.Checked)
-            Assert.True(form.YellowButton.Checked)
+            Assert.True(yellowTicked)
         End Using
     End Sub
 End Class
