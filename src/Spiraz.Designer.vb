@@ -29,7 +29,7 @@ Partial Class Spiraz
         Me.RadiusBox = New System.Windows.Forms.TextBox()
         Me.SmoothnessBox = New System.Windows.Forms.TextBox()
         Me.HoleBox = New System.Windows.Forms.TextBox()
-        Me.ToDo = New System.Windows.Forms.TextBox()
+        Me.DrawnBox = New System.Windows.Forms.TextBox()
         Me.PickedList = New System.Windows.Forms.TextBox()
         Me.StartBox = New System.Windows.Forms.TextBox()
         Me.StopBox = New System.Windows.Forms.CheckBox()
@@ -122,12 +122,12 @@ Partial Class Spiraz
         Me.HoleBox.Size = New System.Drawing.Size(40, 20)
         Me.HoleBox.TabIndex = 6
         '
-        'ToDo
+        'DrawnBox
         '
-        Me.ToDo.Location = New System.Drawing.Point(212, 20)
-        Me.ToDo.Name = "ToDo"
-        Me.ToDo.Size = New System.Drawing.Size(44, 20)
-        Me.ToDo.TabIndex = 7
+        Me.DrawnBox.Location = New System.Drawing.Point(212, 20)
+        Me.DrawnBox.Name = "DrawnBox"
+        Me.DrawnBox.Size = New System.Drawing.Size(44, 20)
+        Me.DrawnBox.TabIndex = 7
         '
         'PickedList
         '
@@ -502,7 +502,7 @@ Partial Class Spiraz
         Me.Controls.Add(Me.StopBox)
         Me.Controls.Add(Me.StartBox)
         Me.Controls.Add(Me.PickedList)
-        Me.Controls.Add(Me.ToDo)
+        Me.Controls.Add(Me.DrawnBox)
         Me.Controls.Add(Me.HoleBox)
         Me.Controls.Add(Me.SmoothnessBox)
         Me.Controls.Add(Me.RadiusBox)
@@ -528,7 +528,7 @@ Partial Class Spiraz
     Friend WithEvents RadiusBox As System.Windows.Forms.TextBox
     Friend WithEvents SmoothnessBox As System.Windows.Forms.TextBox
     Friend WithEvents HoleBox As System.Windows.Forms.TextBox
-    Friend WithEvents ToDo As System.Windows.Forms.TextBox
+    Friend WithEvents DrawnBox As System.Windows.Forms.TextBox
     Friend WithEvents PickedList As System.Windows.Forms.TextBox
     Friend WithEvents StartBox As System.Windows.Forms.TextBox
     Friend WithEvents StopBox As System.Windows.Forms.CheckBox

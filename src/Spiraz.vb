@@ -97,7 +97,7 @@ Public Class Spiraz
     ''' </summary>
     Private Sub drawPattern(ByVal colourIndex As Integer)
         'first point is Rcos(cycletotal), Rsin(cycletotal)
-        'next point is above + rcos(Rtheta) where R is the radius and theta ranges over the angle change to complete a circle, from start to ( ((cycle+(todo %/ 100) * 2pi() )
+        'next point is above + rcos(Rtheta) where R is the radius and theta ranges over the angle change to complete a circle, from start to ( ((cycle+(%Drawn / 100) * 2pi() )
         Dim R As Double 'orbiting radius
         Dim r2 As Double 'ball radius
         Dim cycleTotal As Double
@@ -137,7 +137,7 @@ Public Class Spiraz
             ' Start and Drawn are percentages of Cycles full turns. Cycles 10, %Start 0, %Drawn
             ' 100 runs from 0 to 20*pi, which is 30000 segments at Smoothness 3000.
             cyclestart = 2 * Math.PI * CyclesBox.Text() * StartBox.Text() / 100
-            cyclestop = cyclestart + 2 * Math.PI * CyclesBox.Text() * ToDo.Text() / 100
+            cyclestop = cyclestart + 2 * Math.PI * CyclesBox.Text() * DrawnBox.Text() / 100
         Catch ex As Exception
             infoLabel.Text = "ERROR:   One of the entries is not a number!   Do try again...."
             Beep()
@@ -256,7 +256,7 @@ Public Class Spiraz
                     StartBox.Text = parameters(i)
                 Case "%Drawn"
                     i = i + 1
-                    ToDo.Text = parameters(i)
+                    DrawnBox.Text = parameters(i)
                 Case "Clear"
                     i = i + 1
                     ' The text "True" or "False" is converted to Boolean, matching what
@@ -475,7 +475,7 @@ Public Class Spiraz
     ''' </summary>
     Private Sub setParameters(ByRef parameters As String)
         'Radius 39 Loops 6 Cycles 50 Smoothness -9 Hypo(1)/Epitrochoid(-1) 1 Clear False
-        parameters = "Radius " & RadiusBox.Text & "  Loops " & LoopsBox.Text & "  Cycles " & CyclesBox.Text & "  %Hole " & HoleBox.Text & "  Smoothness " & SmoothnessBox.Text & "  Hypo(1)/Epitrochoid(-1) " & direction & "  %Start " & StartBox.Text & "  %Drawn " & ToDo.Text() & "  Clear " & ClearCheckBox.Checked & "  X " & centrex & "  Y " & centrey & "  Colour " & colourIndex
+        parameters = "Radius " & RadiusBox.Text & "  Loops " & LoopsBox.Text & "  Cycles " & CyclesBox.Text & "  %Hole " & HoleBox.Text & "  Smoothness " & SmoothnessBox.Text & "  Hypo(1)/Epitrochoid(-1) " & direction & "  %Start " & StartBox.Text & "  %Drawn " & DrawnBox.Text() & "  Clear " & ClearCheckBox.Checked & "  X " & centrex & "  Y " & centrey & "  Colour " & colourIndex
         If SystemButton.Checked Then parameters = parameters & " System " Else parameters = parameters & " Pen "
         If RainbowButton.Checked Then
             parameters = parameters & " Rainbow "

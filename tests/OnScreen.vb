@@ -18,7 +18,7 @@ Module OnScreen
         form.LoopsBox.Text = loops
         form.RadiusBox.Text = radius
         form.SmoothnessBox.Text = smoothness
-        form.ToDo.Text = drawn
+        form.DrawnBox.Text = drawn
         form.HoleBox.Text = hole
         form.StartBox.Text = start
     End Sub
