@@ -47,7 +47,7 @@ Public Class Spiraz
     Dim demoFont As Font = New Font("Arial", 14)
     Dim blueBrush As New SolidBrush(Color.Blue)
     Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)   'allows " Sleep(milliseconds) of waiting - to let eyes see things
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Spiraz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         g = PictureBox1.CreateGraphics()
         makeRainbow()
     End Sub
@@ -489,7 +489,7 @@ Public Class Spiraz
     ''' Two handlers are attached to each of these boxes: this one sets direction, and the later one
     ''' clears the opposite box. Unchecking a box leaves direction as it was.
     ''' </summary>
-    Private Sub hypocycloid_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hypotrochoid.CheckedChanged
+    Private Sub hypotrochoid_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hypotrochoid.CheckedChanged
         If Hypotrochoid.Checked() Then direction = 1
     End Sub
 
@@ -623,11 +623,11 @@ Public Class Spiraz
         Application.DoEvents()
     End Sub
 
-    Private Sub Hypotrochoid_CheckedChanged(sender As Object, e As EventArgs) Handles Hypotrochoid.CheckedChanged
+    Private Sub Hypotrochoid_UnchecksEpitrochoid(sender As Object, e As EventArgs) Handles Hypotrochoid.CheckedChanged
         If Hypotrochoid.Checked Then Epitrochoid.Checked = False
     End Sub
 
-    Private Sub Epitrochoid_CheckedChanged_1(sender As Object, e As EventArgs) Handles Epitrochoid.CheckedChanged
+    Private Sub Epitrochoid_UnchecksHypotrochoid(sender As Object, e As EventArgs) Handles Epitrochoid.CheckedChanged
         If Epitrochoid.Checked Then Hypotrochoid.Checked = False
     End Sub
 End Class
