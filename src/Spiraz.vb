@@ -1,14 +1,6 @@
 Imports System.Drawing.Drawing2D
 Public Class Spiraz
 
-    Dim Redval As Boolean
-    Dim Orangeval As Boolean
-    Dim yellowval As Boolean
-    Dim greenval As Boolean
-    Dim cyanval As Boolean
-    Dim blue As Boolean
-    Dim magenta As Boolean
-    Dim black As Boolean
     Dim g As Graphics
     ''' <summary>
     ''' systemRainbow is filled for indices 0 to 70, and entry 70 (this value) comes out black.
