@@ -10,7 +10,7 @@ Module OnScreen
         Application.DoEvents()
     End Function
 
-    ''' <summary>By default the entries of the issue's example.</summary>
+    ''' <summary>By default the entries of the Demo's first scene.</summary>
     Sub Enter(form As WindowsApplication2.Spiraz, Optional cycles As String = "10", Optional loops As String = "3",
               Optional radius As String = "180", Optional smoothness As String = "3000", Optional drawn As String = "100",
               Optional hole As String = "40", Optional start As String = "0")
